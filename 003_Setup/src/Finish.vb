@@ -1,0 +1,24 @@
+Imports System.Windows.Forms
+
+Public Class Finish
+
+    Private Sub BFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BFinish.Click
+        ' A failed launch is ignored so that Setup still exits below.
+        Try
+            If CheckBox1.Checked Then
+                ' Avoids a doubled backslash when the install folder already ends with one.
+                If Wizard.File.EndsWith("\") Then
+                    Process.Start(Wizard.File & "Multi Copy.exe")
+                Else
+                    Process.Start(Wizard.File & "\Multi Copy.exe")
+                End If
+            End If
+        Catch
+        End Try
+        End
+    End Sub
+
+    Private Sub Finish_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        BFinish.Select()
+    End Sub
+End Class

@@ -1,0 +1,95 @@
+Imports System
+Imports System.IO
+Imports Microsoft.Win32
+
+Public Class Uninstall
+
+    Dim Key As RegistryKey
+    Dim Data As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\DalmeNex Corporation\Multi Copy\"
+    Dim D As String
+    Dim S As String
+    Dim Q As String
+    Dim Adr As String
+
+    Private Sub Install_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Try
+
+            ProgressBar1.Value = 25
+            Label3.Text = "Preparing to uninstall..."
+
+            D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
+            S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
+            ' Drops "\Local Settings", so "...\Local Settings\Application Data\Microsoft\..."
+            ' becomes "...\Application Data\Microsoft\...". Paths without that segment pass
+            ' unchanged.
+            Q = (System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk").Replace("\Local Settings", "")
+
+            ProgressBar1.Value = 25
+            Label3.Text = "Deleting files..."
+
+            ' Each step has its own Try, so a failure skips only the rest of that step. Data is
+            ' deleted only if the install folder delete succeeded.
+            Try
+                Key = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy", True)
+                Adr = Key.GetValue("DestPath", "")
+                Directory.Delete(Adr, True)
+                Directory.Delete(Data, True)
+            Catch
+            End Try
+
+            ProgressBar1.Value = 50
+            Label3.Text = "Deleting registry values..."
+
+            Try
+                Key = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run\", True)
+                ' False keeps an absent value from raising.
+                Key.DeleteValue("DalmeNex Multi Copy", False)
+                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy")
+                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\DalmeNex Co.\Multi Copy")
+            Catch
+            End Try
+
+            ProgressBar1.Value = 75
+            Label3.Text = "Finishing uninstallation..."
+
+            ' The first shortcut that cannot be deleted stops the ones after it.
+            Try
+                Kill(D)
+                Kill(S)
+                Kill(Q)
+            Catch
+            End Try
+
+            ProgressBar1.Value = 100
+
+        Catch ex As Exception
+            Main.ErrStr = ex.Message
+            Timer2.Enabled = True
+        End Try
+
+    End Sub
+
+    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
+        If MsgBox("Are you sure you want to cancel the setup?" & vbCr & vbCr & "If you exit now, the program will not be uninstalled.", vbYesNo + vbInformation, "DalmeNex Install Now") = vbYes Then End
+    End Sub
+
+    ''' <summary>
+    ''' Timer1 starts enabled and polls until Load reaches 100.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If ProgressBar1.Value = 100 Then
+            Timer1.Enabled = False
+            Main.Page4.Visible = False
+            Main.Page5.Visible = True
+        End If
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        ' Disabled first so the page switch happens once.
+        Timer2.Enabled = False
+        Main.Page4.Visible = False
+        Main.Page6.Visible = True
+    End Sub
+
+End Class
