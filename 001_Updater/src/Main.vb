@@ -49,7 +49,8 @@ Public Class Main
         Try
             If Ver > Cur Then
                 If MsgBox("The DalmeNex Multi Copy will be automatically closed while updating. Do you want to proceed?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
-                    My.Computer.Network.DownloadFile("http://update.pellevio.example/multicopy/update.upd", App & "\update\update.upd", "", "", True, 1000000000, True)
+                    ' No progress dialog: Mono's VB runtime fails to build the one that showUI asks for.
+                    My.Computer.Network.DownloadFile("http://update.pellevio.example/multicopy/update.upd", App & "\update\update.upd", "", "", False, 1000000000, True)
                     File.Copy(App & "\update\update.upd", AppData & "\multicopy.zip", True)
                     Dim P As Process
                     For Each P In Process.GetProcessesByName("Multi Copy")

@@ -160,6 +160,10 @@ Public Class Main
 
 #Region "Form Events"
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when TStart sets ShowInTaskbar; the start runs once, as on Windows.
+        Static Loaded As Boolean
+        If Loaded Then Exit Sub
+        Loaded = True
         KeyboardHook.InstallHook(True)
         RegFirstRun = CBool(Reg.GetValue("FirstRun", True))
         ' Stored inverted on purpose: Work() below flips it once, so the engine ends up in the
