@@ -1,7 +1,7 @@
 Public Class Compact
     Dim Status As String
     Dim Err As String
-    Dim Timer1 As Timer
+    Dim WithEvents Timer1 As New Timer
     Private Sub RadioButtons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged
         If RadioButton1.Checked = True Then
             BInstall.Enabled = True
@@ -48,6 +48,14 @@ Public Class Compact
 
     Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
         End
+    End Sub
+
+    ''' <summary>
+    ''' Setup.Install enables Timer1 when the install fails.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Enabled = False
+        MsgBox(Err, MsgBoxStyle.Critical, "Installation Failed")
     End Sub
 
     Private Sub Compact_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

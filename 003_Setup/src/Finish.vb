@@ -6,11 +6,12 @@ Public Class Finish
         ' A failed launch is ignored so that Setup still exits below.
         Try
             If CheckBox1.Checked Then
-                ' Avoids a doubled backslash when the install folder already ends with one.
+                ' Avoids a doubled backslash when the install folder already ends with one. A
+                ' slash, which Windows takes too, lets Mono find the program's folder.
                 If Wizard.File.EndsWith("\") Then
                     Process.Start(Wizard.File & "Multi Copy.exe")
                 Else
-                    Process.Start(Wizard.File & "\Multi Copy.exe")
+                    Process.Start(Wizard.File & "/Multi Copy.exe")
                 End If
             End If
         Catch

@@ -11,7 +11,7 @@ Public Class Setup
     ''' The bar steps through 0, 25, 50, 75 and 100 as each stage finishes. Failures set Err and
     ''' enable Tmr instead of throwing.
     ''' </summary>
-    Public Sub Install(ByVal Dest As String, ByVal Status As String, ByVal Err As String, ByVal DesktopIcon As Boolean, ByVal StartMenuIcon As Boolean, ByVal QuickLaunchIcon As Boolean, ByVal Progress As ProgressBar, ByVal Tmr As Timer)
+    Public Sub Install(ByVal Dest As String, ByRef Status As String, ByRef Err As String, ByVal DesktopIcon As Boolean, ByVal StartMenuIcon As Boolean, ByVal QuickLaunchIcon As Boolean, ByVal Progress As ProgressBar, ByVal Tmr As Timer)
         Try
             Progress.Value = 0
             Status = "Preparing to install..."
@@ -46,9 +46,9 @@ Public Class Setup
                 Tmr.Enabled = True
             Else
                 ' x extracts with folder paths and -o+ overwrites existing files. Paths are quoted
-                ' for spaces. WaitForExit is needed because the lines below read the extracted
-                ' Uninstall.exe.
-                Process.Start(App & "Unrar.exe", " x -o+ """ & App & "data.rar"" """ & Adr & """").WaitForExit()
+                ' for spaces, the folder without its last backslash, which would escape the quote.
+                ' WaitForExit is needed because the lines below read the extracted Uninstall.exe.
+                Process.Start(App & "Unrar.exe", " x -o+ """ & App & "data.rar"" """ & Adr.TrimEnd("\"c) & """").WaitForExit()
                 ' Overwrite is on so a reinstall replaces the copies kept under Data.
                 IO.File.Copy(App & "data.rar", Data & "data.rar", True)
                 IO.File.Copy(App & "Unrar.exe", Data & "Unrar.exe", True)

@@ -34,8 +34,9 @@ Public Class Reinstall
                 System.IO.Directory.CreateDirectory(Adr)
                 Dim s As String = App & "Unrar.exe"
                 ' x extracts with folder paths and -o+ overwrites existing files; both paths are
-                ' quoted because they can contain spaces.
-                Dim str As String = " x -o+ " & Chr(34) & App & "data.rar" & Chr(34) & " " & Chr(34) & Adr & Chr(34)
+                ' quoted because they can contain spaces, the folder without its last backslash,
+                ' which would escape the quote.
+                Dim str As String = " x -o+ " & Chr(34) & App & "data.rar" & Chr(34) & " " & Chr(34) & Adr.TrimEnd("\"c) & Chr(34)
                 'Unrar To Program Files
                 Process.Start(s, str).WaitForExit()
                 'Delete redundant files
