@@ -3,24 +3,38 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs the programs' forms in the test process: each test body on a thread of its own, which
-''' gets its own default forms (My.Forms), with the messages pumped and the dialogs answered.
+''' Runs the programs' forms in the test process, all on one thread with a message loop, as Mono's
+''' WinForms keeps one synchronization context; dialogs are answered as they come.
 ''' </summary>
 Friend Module Ui
+    Private Invoker As Control
+
     Sub Run(ByVal Body As Action)
+        If Invoker Is Nothing Then
+            Dim Ready As New ManualResetEvent(False)
+            Dim T As New Thread(Sub()
+                                    Invoker = New Control
+                                    Invoker.CreateControl()
+                                    Ready.Set()
+                                    Application.Run()
+                                End Sub)
+            T.SetApartmentState(ApartmentState.STA)
+            T.IsBackground = True
+            T.Start()
+            Ready.WaitOne()
+        End If
         Dim Failure As Exception = Nothing
-        Dim T As New Thread(Sub()
-                                Try
-                                    Body()
-                                Catch ex As Exception
-                                    Failure = ex
-                                End Try
-                            End Sub)
-        T.SetApartmentState(ApartmentState.STA)
-        T.IsBackground = True
-        T.Start()
+        Dim Done As New ManualResetEvent(False)
+        Invoker.BeginInvoke(New MethodInvoker(Sub()
+                                                  Try
+                                                      Body()
+                                                  Catch ex As Exception
+                                                      Failure = ex
+                                                  End Try
+                                                  Done.Set()
+                                              End Sub))
         ' A dialog that nobody answers would hold the thread for good.
-        If Not T.Join(60000) Then Throw New TimeoutException("The forms did not finish within a minute.")
+        If Not Done.WaitOne(60000) Then Throw New TimeoutException("The forms did not finish within a minute.")
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -45,7 +59,9 @@ Friend Module Ui
                                   For Each F As Form In Application.OpenForms
                                       If F.Modal AndAlso F.Visible Then
                                           Poll.Stop()
-                                          Shown = String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text))
+                                          ' Mono's message box draws its text itself, from this field.
+                                          Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                          Shown = If(Text Is Nothing, String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text)), CStr(Text.GetValue(F)))
                                           Answer(F)
                                           Exit For
                                       End If
@@ -58,5 +74,41 @@ Friend Module Ui
 
     Function Reply(ByVal Result As DialogResult) As Action(Of Form)
         Return Sub(F) F.DialogResult = Result
+    End Function
+End Module
+
+''' <summary>
+''' The buttons that end the program (End stops the whole process) are pressed in a process of
+''' their own: Tests.exe TYPE BUTTON [ANSWER] shows the form or page TYPE, answers its message box
+''' with ANSWER and presses BUTTON; it exits with 0 through End, or with 3 when nothing ended it.
+''' Ends(...) runs it and tells whether End was reached.
+''' </summary>
+Friend Module Harness
+    ''' <summary>
+    ''' The tests' own folder, beside the programs; Application.StartupPath is the test host's.
+    ''' </summary>
+    Public ReadOnly Bin As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location)
+
+    <STAThread>
+    Function Main(ByVal Args As String()) As Integer
+        Dim Shown As Control = CType(Activator.CreateInstance(Type.GetType(Args(0), True)), Control)
+        Dim Host As Form = TryCast(Shown, Form)
+        If Host Is Nothing Then
+            Host = New Form With {.ClientSize = Shown.Size}
+            Host.Controls.Add(Shown)
+        End If
+        Ui.OnDialog(Ui.Reply(If(Args.Length > 2, CType([Enum].Parse(GetType(DialogResult), Args(2)), DialogResult), DialogResult.OK)))
+        Host.Show()
+        If Args(1) <> "" Then CType(Shown.Controls.Find(Args(1), True)(0), Button).PerformClick()
+        Ui.Pump(500)
+        Return 3
+    End Function
+
+    Function Ends(ByVal ParamArray Args As String()) As Boolean
+        Dim Start As New ProcessStartInfo("mono", """" & IO.Path.Combine(Bin, "Tests.exe") & """ " & String.Join(" ", Args.Select(Function(A) """" & A & """"))) With {.UseShellExecute = False}
+        Using P As Process = Process.Start(Start)
+            If Not P.WaitForExit(30000) Then P.Kill()
+            Return P.HasExited AndAlso P.ExitCode = 0
+        End Using
     End Function
 End Module

@@ -1,14 +1,107 @@
 Imports System.IO
+Imports System.IO.Compression
 
+''' <summary>
+''' The Updater against the update server stand-in, reached through http_proxy as the README says.
+''' </summary>
 Public Class UpdaterTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Served As String = Path.Combine(Path.GetTempPath(), "multicopy-served")
+    Private Shared Server As Process
+    Private ReadOnly Ver As String = Path.Combine(Application.StartupPath, "update", "update.ver")
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.GetDirectoryName(Ver))
+        File.WriteAllText(Ver, "1.0.0")
+        Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "DalmeNex Corporation", "Multi Copy"))
+        If Server Is Nothing Then
+            Directory.CreateDirectory(Served)
+            Server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Harness.Bin, "UpdateServer.exe") & """ """ & Served & """ 18731") With {.UseShellExecute = False})
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Server.Kill()
+            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:18731")
+            Threading.Thread.Sleep(1000)
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        File.Delete(Path.Combine(Application.StartupPath, "ReadMe.txt"))
+    End Sub
+
+    Private Shared Function GetInfo(ByVal Latest As String) As Updater.Main
+        File.WriteAllText(Path.Combine(Served, "update.ver"), Latest)
+        Dim Form As New Updater.Main
+        Form.Show()
+        Form.BGetInfo.PerformClick()
+        Dim Watch As Stopwatch = Stopwatch.StartNew()
+        Do While Form.BG1.IsBusy And Watch.ElapsedMilliseconds < 10000
+            Ui.Pump(50)
+        Loop
+        Return Form
+    End Function
+
     <Fact>
     Public Sub StartShowsTheInstalledVersion()
-        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "update"))
-        File.WriteAllText(Path.Combine(Application.StartupPath, "update", "update.ver"), "1.0.0")
         Ui.Run(Sub()
-                   Dim Form As Updater.Main = Updater.My.MyProject.Forms.Main
+                   Dim Form As New Updater.Main
                    Form.Show()
                    Assert.Contains("Current Version: 1.0.0", Form.LInfo.Text)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartWithoutTheVersionFileEnds()
+        File.Delete(Path.Combine(Harness.Bin, "update", "update.ver"))
+        Assert.True(Harness.Ends("Updater.Main, Updater", ""))
+    End Sub
+
+    <Fact>
+    Public Sub GetInfoShowsTheServedVersionAndEnablesUpdate()
+        Ui.Run(Sub()
+                   Dim Form As Updater.Main = GetInfo("1.0.1")
+                   Assert.Contains("Latest Version: 1.0.1", Form.LInfo.Text)
+                   Assert.True(Form.BUpdate.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateUnzipsTheServedUpdateAndRecordsTheVersion()
+        File.Delete(Path.Combine(Served, "update.upd"))
+        Using Zip As ZipArchive = ZipFile.Open(Path.Combine(Served, "update.upd"), ZipArchiveMode.Create)
+            Using W As New StreamWriter(Zip.CreateEntry("ReadMe.txt").Open())
+                W.Write("new")
+            End Using
+        End Using
+        Ui.Run(Sub()
+                   Dim Form As Updater.Main = GetInfo("1.0.1")
+                   Ui.OnDialog(Sub(F)
+                                   F.DialogResult = DialogResult.Yes
+                                   Ui.OnDialog(Ui.Reply(DialogResult.OK))
+                               End Sub)
+                   Form.BUpdate.PerformClick()
+                   Ui.Pump(300)
+                   Do While Form.BG2.IsBusy
+                       Ui.Pump(50)
+                   Loop
+               End Sub)
+        File.Delete(Path.Combine(Served, "update.upd"))
+        Assert.Equal("new", File.ReadAllText(Path.Combine(Application.StartupPath, "ReadMe.txt")))
+        Assert.Equal("1.0.1", File.ReadAllText(Ver))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWithTheSameVersionSaysUpToDate()
+        Ui.Run(Sub()
+                   Dim Form As Updater.Main = GetInfo("1.0.0")
+                   Ui.OnDialog(Ui.Reply(DialogResult.OK))
+                   Form.BUpdate.PerformClick()
+                   Ui.Pump(500)
+               End Sub)
+        Assert.Contains("up to date", Ui.Shown)
+    End Sub
+
+    <Fact>
+    Public Sub CancelEnds()
+        Assert.True(Harness.Ends("Updater.Main, Updater", "BCancel"))
     End Sub
 End Class
