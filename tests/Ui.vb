@@ -13,15 +13,20 @@ Friend Module Ui
         If Invoker Is Nothing Then
             Dim Ready As New ManualResetEvent(False)
             Dim T As New Thread(Sub()
-                                    Invoker = New Control
-                                    Invoker.CreateControl()
-                                    Ready.Set()
+                                    Try
+                                        Dim Made As New Control
+                                        Made.CreateControl()
+                                        Invoker = Made
+                                    Finally
+                                        Ready.Set()
+                                    End Try
                                     Application.Run()
                                 End Sub)
             T.SetApartmentState(ApartmentState.STA)
             T.IsBackground = True
             T.Start()
             Ready.WaitOne()
+            If Invoker Is Nothing Then Throw New InvalidOperationException("No window could be made: is DISPLAY set?")
         End If
         Dim Failure As Exception = Nothing
         Dim Done As New ManualResetEvent(False)
@@ -56,7 +61,7 @@ Friend Module Ui
     Sub OnDialog(ByVal Answer As Action(Of Form))
         Dim Poll As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler Poll.Tick, Sub()
-                                  For Each F As Form In Application.OpenForms
+                                  For Each F As Form In Application.OpenForms.Cast(Of Form).Reverse()
                                       If F.Modal AndAlso F.Visible Then
                                           Poll.Stop()
                                           ' Mono's message box draws its text itself, from this field.
@@ -81,7 +86,7 @@ End Module
 ''' The buttons that end the program (End stops the whole process) are pressed in a process of
 ''' their own: Tests.exe TYPE BUTTON [ANSWER] shows the form or page TYPE, answers its message box
 ''' with ANSWER and presses BUTTON; it exits with 0 through End, or with 3 when nothing ended it.
-''' Ends(...) runs it and tells whether End was reached.
+''' Exits(...) runs it and gives its exit code.
 ''' </summary>
 Friend Module Harness
     ''' <summary>
@@ -99,16 +104,48 @@ Friend Module Harness
         End If
         Ui.OnDialog(Ui.Reply(If(Args.Length > 2, CType([Enum].Parse(GetType(DialogResult), Args(2)), DialogResult), DialogResult.OK)))
         Host.Show()
-        If Args(1) <> "" Then CType(Shown.Controls.Find(Args(1), True)(0), Button).PerformClick()
-        Ui.Pump(500)
+        If Args(1) <> "" Then CallByName(Shown.GetType().GetProperty(Args(1), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Shown), "PerformClick", CallType.Method)
+        Ui.Pump(1500)
         Return 3
     End Function
 
-    Function Ends(ByVal ParamArray Args As String()) As Boolean
+    Private Server As Process
+    Public ReadOnly Served As String = IO.Path.Combine(IO.Path.GetTempPath(), "multicopy-served")
+
+    ''' <summary>
+    ''' Puts a file in the folder that the update server stand-in serves, on 127.0.0.1:18731,
+    ''' where http_proxy sends the programs' requests.
+    ''' </summary>
+    Sub Serve(ByVal Name As String, ByVal Content As Byte())
+        IO.Directory.CreateDirectory(Served)
+        IO.File.WriteAllBytes(IO.Path.Combine(Served, Name), Content)
+        If Server Is Nothing Then
+            Server = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(Bin, "UpdateServer.exe") & """ """ & Served & """ 18731") With {.UseShellExecute = False})
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Server.Kill()
+            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:18731")
+            Thread.Sleep(1000)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The processes whose command line holds Text, such as the programs that a test started.
+    ''' </summary>
+    Function Started(ByVal Text As String) As Integer()
+        Return IO.Directory.GetDirectories("/proc").Where(Function(D) IO.Path.GetFileName(D).All(AddressOf Char.IsDigit)) _
+            .Where(Function(D)
+                       Try
+                           Return IO.File.ReadAllText(IO.Path.Combine(D, "cmdline")).Contains(Text)
+                       Catch
+                           Return False
+                       End Try
+                   End Function).Select(Function(D) CInt(IO.Path.GetFileName(D))).ToArray()
+    End Function
+
+    Function Exits(ByVal ParamArray Args As String()) As Integer
         Dim Start As New ProcessStartInfo("mono", """" & IO.Path.Combine(Bin, "Tests.exe") & """ " & String.Join(" ", Args.Select(Function(A) """" & A & """"))) With {.UseShellExecute = False}
         Using P As Process = Process.Start(Start)
             If Not P.WaitForExit(30000) Then P.Kill()
-            Return P.HasExited AndAlso P.ExitCode = 0
+            Return If(P.HasExited, P.ExitCode, -1)
         End Using
     End Function
 End Module

@@ -7,21 +7,12 @@ Imports System.IO.Compression
 Public Class UpdaterTests
     Implements IDisposable
 
-    Private Shared ReadOnly Served As String = Path.Combine(Path.GetTempPath(), "multicopy-served")
-    Private Shared Server As Process
     Private ReadOnly Ver As String = Path.Combine(Application.StartupPath, "update", "update.ver")
 
     Public Sub New()
         Directory.CreateDirectory(Path.GetDirectoryName(Ver))
         File.WriteAllText(Ver, "1.0.0")
         Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "DalmeNex Corporation", "Multi Copy"))
-        If Server Is Nothing Then
-            Directory.CreateDirectory(Served)
-            Server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Harness.Bin, "UpdateServer.exe") & """ """ & Served & """ 18731") With {.UseShellExecute = False})
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Server.Kill()
-            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:18731")
-            Threading.Thread.Sleep(1000)
-        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -29,7 +20,7 @@ Public Class UpdaterTests
     End Sub
 
     Private Shared Function GetInfo(ByVal Latest As String) As Updater.Main
-        File.WriteAllText(Path.Combine(Served, "update.ver"), Latest)
+        Harness.Serve("update.ver", Text.Encoding.ASCII.GetBytes(Latest))
         Dim Form As New Updater.Main
         Form.Show()
         Form.BGetInfo.PerformClick()
@@ -52,7 +43,7 @@ Public Class UpdaterTests
     <Fact>
     Public Sub StartWithoutTheVersionFileEnds()
         File.Delete(Path.Combine(Harness.Bin, "update", "update.ver"))
-        Assert.True(Harness.Ends("Updater.Main, Updater", ""))
+        Assert.Equal(0, Harness.Exits("Updater.Main, Updater", ""))
     End Sub
 
     <Fact>
@@ -66,12 +57,13 @@ Public Class UpdaterTests
 
     <Fact>
     Public Sub UpdateUnzipsTheServedUpdateAndRecordsTheVersion()
-        File.Delete(Path.Combine(Served, "update.upd"))
-        Using Zip As ZipArchive = ZipFile.Open(Path.Combine(Served, "update.upd"), ZipArchiveMode.Create)
+        Dim Upd As New MemoryStream
+        Using Zip As New ZipArchive(Upd, ZipArchiveMode.Create)
             Using W As New StreamWriter(Zip.CreateEntry("ReadMe.txt").Open())
                 W.Write("new")
             End Using
         End Using
+        Harness.Serve("update.upd", Upd.ToArray())
         Ui.Run(Sub()
                    Dim Form As Updater.Main = GetInfo("1.0.1")
                    Ui.OnDialog(Sub(F)
@@ -84,7 +76,6 @@ Public Class UpdaterTests
                        Ui.Pump(50)
                    Loop
                End Sub)
-        File.Delete(Path.Combine(Served, "update.upd"))
         Assert.Equal("new", File.ReadAllText(Path.Combine(Application.StartupPath, "ReadMe.txt")))
         Assert.Equal("1.0.1", File.ReadAllText(Ver))
     End Sub
@@ -102,6 +93,6 @@ Public Class UpdaterTests
 
     <Fact>
     Public Sub CancelEnds()
-        Assert.True(Harness.Ends("Updater.Main, Updater", "BCancel"))
+        Assert.Equal(0, Harness.Exits("Updater.Main, Updater", "BCancel"))
     End Sub
 End Class

@@ -1,5 +1,5 @@
 Public Class About
     Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LVersion.Text = "Version " & My.Application.Info.Version.ToString(3)
+        LVersion.Text = "Version " & GetType(About).Assembly.GetName().Version.ToString(3)
     End Sub
 End Class
