@@ -13,6 +13,19 @@ Public Class MultiCopyTests
     ''' Writes Setup's default settings, with Pairs (name, value, ...) over them, and starts Main.
     ''' </summary>
     Private Shared Function Start(ByVal ParamArray Pairs As String()) As Main
+        Store(Pairs)
+        Multi_Copy.My.MyProject.Forms.Main = Nothing
+        Multi_Copy.My.MyProject.Forms.Options = Nothing
+        Dim Form As Main = Multi_Copy.My.MyProject.Forms.Main
+        Form.Show()
+        Ui.Pump(100)
+        Return Form
+    End Function
+
+    ''' <summary>
+    ''' Writes the settings as Setup does, with Pairs over the defaults.
+    ''' </summary>
+    Private Shared Sub Store(ByVal ParamArray Pairs As String())
         Dim Defaults As String() = {"FirstRun", "True", "Minimize", "False", "Enable", "True", "CheckUpdate", "False", "MinClose", "True", "OnTop", "False", "Opacity", "False", "OpacityValue", "100", "Linefeeds", "0"}
         Using Settings As RegistryKey = Registry.LocalMachine.CreateSubKey(Key)
             For i As Integer = 0 To Defaults.Length - 1 Step 2
@@ -22,13 +35,7 @@ Public Class MultiCopyTests
                 Settings.SetValue(Pairs(i), Pairs(i + 1))
             Next
         End Using
-        Multi_Copy.My.MyProject.Forms.Main = Nothing
-        Multi_Copy.My.MyProject.Forms.Options = Nothing
-        Dim Form As Main = Multi_Copy.My.MyProject.Forms.Main
-        Form.Show()
-        Ui.Pump(100)
-        Return Form
-    End Function
+    End Sub
 
     Private Shared Sub Raise(ByVal Hook As Object, ByVal EventName As String, ByVal Args As EventArgs)
         CType(Hook.GetType().GetField(EventName & "Event", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Hook), [Delegate]).DynamicInvoke(Hook, Args)
@@ -302,8 +309,10 @@ Public Class MultiCopyTests
         Directory.CreateDirectory(Path.Combine(Harness.Bin, "update"))
         File.WriteAllText(Path.Combine(Harness.Bin, "update", "update.ver"), "1.0.0")
         Harness.Serve("update.ver", Text.Encoding.ASCII.GetBytes("1.0.1"))
+        ' The served version is saved in the data folder that Setup makes.
+        Directory.CreateDirectory(SetupTests.Data)
         Try
-            Ui.Run(Sub() Start("CheckUpdate", "True", "FirstRun", "False"))
+            Store("CheckUpdate", "True", "FirstRun", "False")
             Assert.Equal(3, Harness.Exits("Multi_Copy.Main, Multi Copy", "", "Yes"))
             Assert.NotEmpty(Harness.Started("Updater.exe"))
             Array.ForEach(Harness.Started("Updater.exe"), Sub(Id) Process.GetProcessById(Id).Kill())
@@ -340,7 +349,7 @@ Public Class MultiCopyTests
 
     <Fact>
     Public Sub ExitEnds()
-        Ui.Run(Sub() Start("FirstRun", "False"))
+        Store("FirstRun", "False")
         Assert.Equal(0, Harness.Exits("Multi_Copy.Main, Multi Copy", "TExit"))
     End Sub
 End Class

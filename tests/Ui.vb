@@ -12,21 +12,24 @@ Friend Module Ui
     Sub Run(ByVal Body As Action)
         If Invoker Is Nothing Then
             Dim Ready As New ManualResetEvent(False)
+            Dim Refused As Exception = Nothing
             Dim T As New Thread(Sub()
                                     Try
                                         Dim Made As New Control
                                         Made.CreateControl()
                                         Invoker = Made
+                                    Catch ex As Exception
+                                        Refused = ex
                                     Finally
                                         Ready.Set()
                                     End Try
-                                    Application.Run()
+                                    If Invoker IsNot Nothing Then Application.Run()
                                 End Sub)
             T.SetApartmentState(ApartmentState.STA)
             T.IsBackground = True
             T.Start()
             Ready.WaitOne()
-            If Invoker Is Nothing Then Throw New InvalidOperationException("No window could be made: is DISPLAY set?")
+            If Invoker Is Nothing Then Throw New InvalidOperationException("No window could be made: is DISPLAY set?", Refused)
         End If
         Dim Failure As Exception = Nothing
         Dim Done As New ManualResetEvent(False)
@@ -38,8 +41,13 @@ Friend Module Ui
                                                   End Try
                                                   Done.Set()
                                               End Sub))
-        ' A dialog that nobody answers would hold the thread for good.
-        If Not Done.WaitOne(60000) Then Throw New TimeoutException("The forms did not finish within a minute.")
+        ' A dialog that nobody answers would hold the thread for good; the message names it.
+        If Not Done.WaitOne(60000) Then
+            Dim Waiting As String = ""
+            Invoker.BeginInvoke(New MethodInvoker(Sub() Waiting = String.Join("; ", Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal AndAlso F.Visible).Select(AddressOf Describe))))
+            Thread.Sleep(2000)
+            Throw New TimeoutException("The forms did not finish within a minute; open dialogs: " & Waiting)
+        End If
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -64,9 +72,7 @@ Friend Module Ui
                                   For Each F As Form In Application.OpenForms.Cast(Of Form).Reverse()
                                       If F.Modal AndAlso F.Visible Then
                                           Poll.Stop()
-                                          ' Mono's message box draws its text itself, from this field.
-                                          Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                          Shown = If(Text Is Nothing, String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text)), CStr(Text.GetValue(F)))
+                                          Shown = Describe(F)
                                           Answer(F)
                                           Exit For
                                       End If
@@ -75,10 +81,17 @@ Friend Module Ui
         Poll.Start()
     End Sub
 
+    Private Function Describe(ByVal F As Form) As String
+        ' Mono's message box draws its text itself, from this field.
+        Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(Text Is Nothing, String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text)), CStr(Text.GetValue(F)))
+    End Function
+
     Public Shown As String
 
     Function Reply(ByVal Result As DialogResult) As Action(Of Form)
-        Return Sub(F) F.DialogResult = Result
+        ' Set on the dialog's own thread: the programs also ask from their background workers.
+        Return Sub(F) F.BeginInvoke(New MethodInvoker(Sub() F.DialogResult = Result))
     End Function
 End Module
 
@@ -106,6 +119,12 @@ Friend Module Harness
         Host.Show()
         If Args(1) <> "" Then CallByName(Shown.GetType().GetProperty(Args(1), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Shown), "PerformClick", CallType.Method)
         Ui.Pump(1500)
+        ' A slow machine may show the dialog to answer later; what follows the answer gets a second.
+        Dim Watch As Stopwatch = Stopwatch.StartNew()
+        Do While Args.Length > 2 AndAlso Ui.Shown Is Nothing AndAlso Watch.ElapsedMilliseconds < 20000
+            Ui.Pump(100)
+        Loop
+        If Args.Length > 2 Then Ui.Pump(1000)
         Return 3
     End Function
 
@@ -120,10 +139,12 @@ Friend Module Harness
         IO.Directory.CreateDirectory(Served)
         IO.File.WriteAllBytes(IO.Path.Combine(Served, Name), Content)
         If Server Is Nothing Then
-            Server = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(Bin, "UpdateServer.exe") & """ """ & Served & """ 18731") With {.UseShellExecute = False})
+            Server = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(Bin, "UpdateServer.exe") & """ """ & Served & """ 18731") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Server.Kill()
             Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:18731")
-            Thread.Sleep(1000)
+            ' It listens once it says so; the requests it prints after are drained.
+            Server.StandardOutput.ReadLine()
+            Call New Thread(Sub() Server.StandardOutput.ReadToEnd()) With {.IsBackground = True}.Start()
         End If
     End Sub
 

@@ -67,7 +67,7 @@ Public Class UpdaterTests
         Ui.Run(Sub()
                    Dim Form As Updater.Main = GetInfo("1.0.1")
                    Ui.OnDialog(Sub(F)
-                                   F.DialogResult = DialogResult.Yes
+                                   Ui.Reply(DialogResult.Yes)(F)
                                    Ui.OnDialog(Ui.Reply(DialogResult.OK))
                                End Sub)
                    Form.BUpdate.PerformClick()
@@ -86,7 +86,9 @@ Public Class UpdaterTests
                    Dim Form As Updater.Main = GetInfo("1.0.0")
                    Ui.OnDialog(Ui.Reply(DialogResult.OK))
                    Form.BUpdate.PerformClick()
-                   Ui.Pump(500)
+                   Do
+                       Ui.Pump(100)
+                   Loop While Form.BG2.IsBusy
                End Sub)
         Assert.Contains("up to date", Ui.Shown)
     End Sub
