@@ -64,13 +64,14 @@ Friend Module Ui
 
     ''' <summary>
     ''' Hands the next modal dialog (a message box, or one of the programs' own) to Answer, which
-    ''' closes it; its text is kept in Shown.
+    ''' closes it; its text is kept in Shown. One left open by an earlier test is not taken.
     ''' </summary>
     Sub OnDialog(ByVal Answer As Action(Of Form))
         Dim Poll As New System.Windows.Forms.Timer With {.Interval = 50}
+        Dim Before As Form() = Application.OpenForms.Cast(Of Form).ToArray()
         AddHandler Poll.Tick, Sub()
                                   For Each F As Form In Application.OpenForms.Cast(Of Form).Reverse()
-                                      If F.Modal AndAlso F.Visible Then
+                                      If F.Modal AndAlso F.Visible AndAlso Not Before.Contains(F) Then
                                           Poll.Stop()
                                           Shown = Describe(F)
                                           Answer(F)

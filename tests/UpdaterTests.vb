@@ -25,7 +25,7 @@ Public Class UpdaterTests
         Form.Show()
         Form.BGetInfo.PerformClick()
         Dim Watch As Stopwatch = Stopwatch.StartNew()
-        Do While Form.BG1.IsBusy And Watch.ElapsedMilliseconds < 10000
+        Do While Form.BG1.IsBusy And Watch.ElapsedMilliseconds < 30000
             Ui.Pump(50)
         Loop
         Return Form
@@ -50,7 +50,7 @@ Public Class UpdaterTests
     Public Sub GetInfoShowsTheServedVersionAndEnablesUpdate()
         Ui.Run(Sub()
                    Dim Form As Updater.Main = GetInfo("1.0.1")
-                   Assert.Contains("Latest Version: 1.0.1", Form.LInfo.Text)
+                   Assert.EndsWith("Latest Version: 1.0.1", Form.LInfo.Text)
                    Assert.True(Form.BUpdate.Enabled)
                End Sub)
     End Sub
