@@ -44,8 +44,7 @@ Friend Module Ui
         ' A dialog that nobody answers would hold the thread for good; the message names it.
         If Not Done.WaitOne(60000) Then
             Dim Waiting As String = ""
-            Invoker.BeginInvoke(New MethodInvoker(Sub() Waiting = String.Join("; ", Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal AndAlso F.Visible).Select(AddressOf Describe))))
-            Thread.Sleep(2000)
+            Invoker.BeginInvoke(New MethodInvoker(Sub() Waiting = String.Join("; ", Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal AndAlso F.Visible).Select(AddressOf Describe)))).AsyncWaitHandle.WaitOne(2000)
             Throw New TimeoutException("The forms did not finish within a minute; open dialogs: " & Waiting)
         End If
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()

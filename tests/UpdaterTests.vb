@@ -23,13 +23,20 @@ Public Class UpdaterTests
         Harness.Serve("update.ver", Text.Encoding.ASCII.GetBytes(Latest))
         Dim Form As New Updater.Main
         Form.Show()
-        Form.BGetInfo.PerformClick()
-        Dim Watch As Stopwatch = Stopwatch.StartNew()
-        Do While Form.BG1.IsBusy And Watch.ElapsedMilliseconds < 30000
-            Ui.Pump(50)
-        Loop
+        Press(Form.BGetInfo, Form.BG1)
         Return Form
     End Function
+
+    ''' <summary>
+    ''' Presses Button and lets the worker that it starts finish, its dialogs answered, for up to 30 s.
+    ''' </summary>
+    Private Shared Sub Press(ByVal Button As Button, ByVal Worker As ComponentModel.BackgroundWorker)
+        Button.PerformClick()
+        Dim Watch As Stopwatch = Stopwatch.StartNew()
+        Do
+            Ui.Pump(50)
+        Loop While Worker.IsBusy And Watch.ElapsedMilliseconds < 30000
+    End Sub
 
     <Fact>
     Public Sub StartShowsTheInstalledVersion()
@@ -70,11 +77,7 @@ Public Class UpdaterTests
                                    Ui.Reply(DialogResult.Yes)(F)
                                    Ui.OnDialog(Ui.Reply(DialogResult.OK))
                                End Sub)
-                   Form.BUpdate.PerformClick()
-                   Ui.Pump(300)
-                   Do While Form.BG2.IsBusy
-                       Ui.Pump(50)
-                   Loop
+                   Press(Form.BUpdate, Form.BG2)
                End Sub)
         Assert.Equal("new", File.ReadAllText(Path.Combine(Application.StartupPath, "ReadMe.txt")))
         Assert.Equal("1.0.1", File.ReadAllText(Ver))
@@ -85,10 +88,7 @@ Public Class UpdaterTests
         Ui.Run(Sub()
                    Dim Form As Updater.Main = GetInfo("1.0.0")
                    Ui.OnDialog(Ui.Reply(DialogResult.OK))
-                   Form.BUpdate.PerformClick()
-                   Do
-                       Ui.Pump(100)
-                   Loop While Form.BG2.IsBusy
+                   Press(Form.BUpdate, Form.BG2)
                End Sub)
         Assert.Contains("up to date", Ui.Shown)
     End Sub
