@@ -25,7 +25,7 @@ Public Class MultiCopyTests
     ''' <summary>
     ''' Writes the settings as Setup does, with Pairs over the defaults.
     ''' </summary>
-    Private Shared Sub Store(ByVal ParamArray Pairs As String())
+    Friend Shared Sub Store(ByVal ParamArray Pairs As String())
         Dim Defaults As String() = {"FirstRun", "True", "Minimize", "False", "Enable", "True", "CheckUpdate", "False", "MinClose", "True", "OnTop", "False", "Opacity", "False", "OpacityValue", "100", "Linefeeds", "0"}
         Using Settings As RegistryKey = Registry.LocalMachine.CreateSubKey(Key)
             For i As Integer = 0 To Defaults.Length - 1 Step 2
@@ -315,18 +315,35 @@ Public Class MultiCopyTests
             Store("CheckUpdate", "True", "FirstRun", "False")
             Assert.Equal(3, Harness.Exits("Multi_Copy.Main, Multi Copy", "", "Yes"))
             Assert.NotEmpty(Harness.Started("Updater.exe"))
-            Array.ForEach(Harness.Started("Updater.exe"), Sub(Id) Process.GetProcessById(Id).Kill())
+            Array.ForEach(Harness.Started("Updater.exe"), Sub(Id) Diagnostics.Process.GetProcessById(Id).Kill())
             Assert.Equal(3, Harness.Exits("Multi_Copy.Main, Multi Copy", "MUpdate"))
             Assert.NotEmpty(Harness.Started("Updater.exe"))
         Finally
-            Array.ForEach(Harness.Started("Updater.exe"), Sub(Id) Process.GetProcessById(Id).Kill())
+            Array.ForEach(Harness.Started("Updater.exe"), Sub(Id) Diagnostics.Process.GetProcessById(Id).Kill())
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A recording xdg-open, first on PATH, stands for the viewer; the program is started in a
+    ''' process of its own, which ends at once should the click throw.
+    ''' </summary>
     <Fact>
-    Public Sub HelpIsCompiledBesideTheProgram()
-        Dim Help As Byte() = File.ReadAllBytes(Path.Combine(Harness.Bin, "Help.chm"))
-        Assert.Equal("ITSF", Text.Encoding.ASCII.GetString(Help, 0, 4))
+    Public Sub ContentsHandsTheHelpToTheViewerAndKeepsRunning()
+        Dim Viewer As String = Path.Combine(Path.GetTempPath(), "multicopy-viewer")
+        Dim Opened As String = Path.Combine(Viewer, "opened")
+        Directory.CreateDirectory(Viewer)
+        File.Delete(Opened)
+        File.WriteAllText(Path.Combine(Viewer, "xdg-open"), "#!/bin/sh" & vbLf & "printf %s ""$1"" > """ & Opened & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(Viewer, "xdg-open") & """").WaitForExit()
+        Dim Before As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Viewer & ":" & Before)
+        Try
+            Store("FirstRun", "False")
+            Assert.Equal(3, Harness.Exits("Multi_Copy.Main, Multi Copy", "MContents"))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Before)
+        End Try
+        Assert.Equal(Path.Combine(Harness.Bin, "Help.chm"), File.ReadAllText(Opened))
     End Sub
 
     <Fact>

@@ -63,7 +63,7 @@ Public Class UpdaterTests
     End Sub
 
     <Fact>
-    Public Sub UpdateUnzipsTheServedUpdateAndRecordsTheVersion()
+    Public Sub UpdateClosesMultiCopyUnzipsTheServedUpdateAndRecordsTheVersion()
         Dim Upd As New MemoryStream
         Using Zip As New ZipArchive(Upd, ZipArchiveMode.Create)
             Using W As New StreamWriter(Zip.CreateEntry("ReadMe.txt").Open())
@@ -71,14 +71,21 @@ Public Class UpdaterTests
             End Using
         End Using
         Harness.Serve("update.upd", Upd.ToArray())
-        Ui.Run(Sub()
-                   Dim Form As Updater.Main = GetInfo("1.0.1")
-                   Ui.OnDialog(Sub(F)
-                                   Ui.Reply(DialogResult.Yes)(F)
-                                   Ui.OnDialog(Ui.Reply(DialogResult.OK))
-                               End Sub)
-                   Press(Form.BUpdate, Form.BG2)
-               End Sub)
+        MultiCopyTests.Store("FirstRun", "False")
+        Dim Running As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Harness.Bin, "Multi Copy.exe") & """") With {.UseShellExecute = False})
+        Try
+            Ui.Run(Sub()
+                       Dim Form As Updater.Main = GetInfo("1.0.1")
+                       Ui.OnDialog(Sub(F)
+                                       Ui.Reply(DialogResult.Yes)(F)
+                                       Ui.OnDialog(Ui.Reply(DialogResult.OK))
+                                   End Sub)
+                       Press(Form.BUpdate, Form.BG2)
+                   End Sub)
+            Assert.True(Running.WaitForExit(10000))
+        Finally
+            If Not Running.HasExited Then Running.Kill()
+        End Try
         Assert.Equal("new", File.ReadAllText(Path.Combine(Application.StartupPath, "ReadMe.txt")))
         Assert.Equal("1.0.1", File.ReadAllText(Ver))
     End Sub
