@@ -1,7 +1,8 @@
 ' Stand-in for WindowsHookLib, a library of Windows hooks that can't be had here. Only what Multi
 ' Copy calls. No global hook can be had, so LLKeyboardHook sees the keys pressed in the program's
 ' own windows, and ClipboardHook polls the clipboard text. The Boolean arguments are taken and
-' have nothing to decide here.
+' have nothing to decide here. Mono gives the Windows keys no key code; they are known by the X
+' key code that it puts in bits 16-23 of LParam (133 and 134 in the X server's usual keymap).
 
 ''' <summary>
 ''' Raises KeyDown for each key pressed in the program's own windows while installed.
@@ -11,6 +12,8 @@ Public Class LLKeyboardHook
 
     Private Const WM_KEYDOWN As Integer = &H100
     Private Const WM_SYSKEYDOWN As Integer = &H104
+    Private Const X_SUPER_L As Integer = 133
+    Private Const X_SUPER_R As Integer = 134
 
     Public Event KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
 
@@ -20,7 +23,14 @@ Public Class LLKeyboardHook
 
     Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
         If m.Msg = WM_KEYDOWN Or m.Msg = WM_SYSKEYDOWN Then
-            RaiseEvent KeyDown(Me, New KeyEventArgs(CType(m.WParam.ToInt32(), Keys) Or Control.ModifierKeys))
+            Dim Key As Keys = CType(m.WParam.ToInt32(), Keys)
+            If Key = Keys.None Then
+                Select Case (m.LParam.ToInt64() >> 16) And &HFF
+                    Case X_SUPER_L : Key = Keys.LWin
+                    Case X_SUPER_R : Key = Keys.RWin
+                End Select
+            End If
+            RaiseEvent KeyDown(Me, New KeyEventArgs(Key Or Control.ModifierKeys))
         End If
         Return False
     End Function
