@@ -23,7 +23,13 @@ Public Class UpdaterTests
         Harness.Serve("update.ver", Text.Encoding.ASCII.GetBytes(Latest))
         Dim Form As New Updater.Main
         Form.Show()
-        Press(Form.BGetInfo, Form.BG1)
+        ' The worker may touch the form's controls only through the form's thread.
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            Press(Form.BGetInfo, Form.BG1)
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = False
+        End Try
         Return Form
     End Function
 
@@ -72,10 +78,11 @@ Public Class UpdaterTests
         End Using
         Harness.Serve("update.upd", Upd.ToArray())
         MultiCopyTests.Store("FirstRun", "False")
+        File.WriteAllText(Ver, "1.0.9")
         Dim Running As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Harness.Bin, "Multi Copy.exe") & """") With {.UseShellExecute = False})
         Try
             Ui.Run(Sub()
-                       Dim Form As Updater.Main = GetInfo("1.0.1")
+                       Dim Form As Updater.Main = GetInfo("1.0.10")
                        Ui.OnDialog(Sub(F)
                                        Ui.Reply(DialogResult.Yes)(F)
                                        Ui.OnDialog(Ui.Reply(DialogResult.OK))
@@ -87,7 +94,7 @@ Public Class UpdaterTests
             If Not Running.HasExited Then Running.Kill()
         End Try
         Assert.Equal("new", File.ReadAllText(Path.Combine(Application.StartupPath, "ReadMe.txt")))
-        Assert.Equal("1.0.1", File.ReadAllText(Ver))
+        Assert.Equal("1.0.10", File.ReadAllText(Ver))
     End Sub
 
     <Fact>

@@ -21,11 +21,11 @@ Public Class Main
     End Sub
 
     Private Sub BUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BUpdate.Click
-        BG2.RunWorkerAsync()
+        If Not BG2.IsBusy Then BG2.RunWorkerAsync()
     End Sub
 
     Private Sub BGetInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGetInfo.Click
-        BG1.RunWorkerAsync()
+        If Not BG1.IsBusy Then BG1.RunWorkerAsync()
     End Sub
 
     Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
@@ -34,21 +34,24 @@ Public Class Main
 
     Private Sub BG1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BG1.DoWork
         Try
-            LInfo.Text = "Current Version: " & Cur & vbNewLine & vbNewLine & "Latest Version: Downloading..."
+            ' The worker's thread hands each change of the form's controls to the form's own thread.
+            Invoke(New MethodInvoker(Sub() LInfo.Text = "Current Version: " & Cur & vbNewLine & vbNewLine & "Latest Version: Downloading..."))
             My.Computer.Network.DownloadFile("http://update.pellevio.example/multicopy/update.ver", AppData & "\multicopy.ver", "", "", False, 1000000000, True)
             Ver = My.Computer.FileSystem.ReadAllText(AppData & "\multicopy.ver")
-            LInfo.Text = "Current Version: " & Cur & vbNewLine & vbNewLine & "Latest Version: " & Ver
-            BUpdate.Enabled = True
+            Invoke(New MethodInvoker(Sub()
+                                         LInfo.Text = "Current Version: " & Cur & vbNewLine & vbNewLine & "Latest Version: " & Ver
+                                         BUpdate.Enabled = True
+                                     End Sub))
         Catch exc As Exception
-            LInfo.Text = "Current Version: " & Cur & vbNewLine & vbNewLine & "Latest Version: Error"
+            Invoke(New MethodInvoker(Sub() LInfo.Text = "Current Version: " & Cur & vbNewLine & vbNewLine & "Latest Version: Error"))
             MsgBox(exc.Message, MsgBoxStyle.Critical, Text)
         End Try
     End Sub
 
     Private Sub BG2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BG2.DoWork
         Try
-            If Ver > Cur Then
-                If MsgBox("The DalmeNex Multi Copy will be automatically closed while updating. Do you want to proceed?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
+            If New Version(Ver) > New Version(Cur) Then
+                If MsgBox("The DalmeNex Multi Copy will be automatically closed while updating. Do you want to proceed?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
                     ' No progress dialog: Mono's VB runtime fails to build the one that showUI asks for.
                     My.Computer.Network.DownloadFile("http://update.pellevio.example/multicopy/update.upd", App & "\update\update.upd", "", "", False, 1000000000, True)
                     File.Copy(App & "\update\update.upd", AppData & "\multicopy.zip", True)
@@ -82,5 +85,9 @@ Public Class Main
 
         Dim CopyItems As Shell32.FolderItems = FilesToCopy.Items
         CopyToHere.CopyHere(CopyItems, 20)
+        ' CopyHere returns before the Shell has copied everything: wait until every item is there.
+        Do While CopyToHere.Items.Count < CopyItems.Count
+            Threading.Thread.Sleep(100)
+        Loop
     End Sub
 End Class

@@ -1,6 +1,7 @@
 ' Stand-in for the Windows Shell COM library (Shell32), which Mono lacks. Only what Updater's
-' Unzip calls: NameSpace on a zip or a folder, Folder.Items and Folder.CopyHere, which unzips for
-' real with System.IO.Compression. Compiled into the program, as Windows embeds interop types.
+' Unzip calls: NameSpace on a zip or a folder, Folder.Items, FolderItems.Count and Folder.CopyHere,
+' which unzips for real with System.IO.Compression, before it returns. Compiled into the program,
+' as Windows embeds interop types.
 Imports System.IO
 Imports System.IO.Compression
 
@@ -50,5 +51,17 @@ Namespace Global.Shell32
         Friend Sub New(ByVal Path As String)
             Me.Path = Path
         End Sub
+
+        ''' <summary>
+        ''' The files and folders at the top of the folder, or of the zip file.
+        ''' </summary>
+        Public ReadOnly Property Count() As Integer
+            Get
+                If Directory.Exists(Path) Then Return Directory.GetFileSystemEntries(Path).Length
+                Using Zip As ZipArchive = ZipFile.OpenRead(Path)
+                    Return Zip.Entries.Select(Function(Entry) Entry.FullName.Split("/"c, "\"c)(0)).Distinct().Count()
+                End Using
+            End Get
+        End Property
     End Class
 End Namespace
