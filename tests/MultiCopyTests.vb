@@ -70,6 +70,16 @@ Public Class MultiCopyTests
                    Assert.False(Form.Visible)
                    Assert.Equal("Enable Copy Engine", Form.MWork.Text)
                End Sub)
+        ' Without the key every setting reads its default.
+        Registry.LocalMachine.DeleteSubKeyTree(Key)
+        Ui.Run(Sub()
+                   Multi_Copy.My.MyProject.Forms.Main = Nothing
+                   Dim Form As Main = Multi_Copy.My.MyProject.Forms.Main
+                   Form.Show()
+                   Ui.Pump(100)
+                   Assert.False(Form.Visible)
+                   Assert.Equal("Enable Copy Engine", Form.MWork.Text)
+               End Sub)
     End Sub
 
     <Fact>
@@ -134,6 +144,13 @@ Public Class MultiCopyTests
                    Next
                    Assert.Equal({"one", "two", "one"}, Pasted)
                    Assert.Equal({"one", "two"}, Items(Form))
+                   ' An empty entry can't be put on the clipboard; what is copied next is still taken.
+                   Form.LST.Items.Add("")
+                   Form.LST.SelectedIndex = 2
+                   Press(Form, Keys.Control Or Keys.V)
+                   Clipboard.SetText("three")
+                   Ui.Pump(600)
+                   Assert.Equal({"one", "two", "", "three"}, Items(Form))
                End Sub)
     End Sub
 
@@ -232,7 +249,7 @@ Public Class MultiCopyTests
     End Function
 
     <Fact>
-    Public Sub ImportSplitsOnReturnsAndExportTrims()
+    Public Sub ImportSplitsTheLinesAndExportTrims()
         Dim ListFile As String = Path.Combine(Path.GetTempPath(), "multicopy-import.txt")
         Dim Exported As String = Path.Combine(Path.GetTempPath(), "multicopy-export.txt")
         File.WriteAllText(ListFile, "a" & vbCrLf & "b")
@@ -241,12 +258,12 @@ Public Class MultiCopyTests
                    Dim Form As Main = Start()
                    Ui.OnDialog(Choose(Form.Open, ListFile))
                    Form.MImport.PerformClick()
-                   Assert.Equal({"a", vbLf & "b"}, Items(Form))
+                   Assert.Equal({"a", "b"}, Items(Form))
                    Form.LST.Items(0) = "  a"
                    Ui.OnDialog(Choose(Form.Save, Exported))
                    Form.MExport.PerformClick()
                End Sub)
-        Assert.Equal("a" & vbCrLf & vbLf & "b", File.ReadAllText(Exported))
+        Assert.Equal("a" & vbCrLf & "b", File.ReadAllText(Exported))
     End Sub
 
     <Fact>
@@ -307,8 +324,8 @@ Public Class MultiCopyTests
     <Fact>
     Public Sub UpdatesStartTheUpdaterFromTheMenuAndWhenANewerVersionIsServed()
         Directory.CreateDirectory(Path.Combine(Harness.Bin, "update"))
-        File.WriteAllText(Path.Combine(Harness.Bin, "update", "update.ver"), "1.0.0")
-        Harness.Serve("update.ver", Text.Encoding.ASCII.GetBytes("1.0.1"))
+        File.WriteAllText(Path.Combine(Harness.Bin, "update", "update.ver"), "1.0.9")
+        Harness.Serve("update.ver", Text.Encoding.ASCII.GetBytes("1.0.10"))
         ' The served version is saved in the data folder that Setup makes.
         Directory.CreateDirectory(SetupTests.Data)
         Try

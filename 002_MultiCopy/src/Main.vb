@@ -5,10 +5,10 @@ Public Class Main
     Private App As String = Application.StartupPath
     Private AppData As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\DalmeNex Corporation\Multi Copy"
     ''' <summary>
-    ''' Opened writable because FirstRun is saved back. OpenSubKey returns Nothing when the key is
-    ''' absent.
+    ''' Opened writable because FirstRun is saved back; made empty when absent, so every setting
+    ''' reads its default.
     ''' </summary>
-    Private Reg As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\DalmeNex Co.\Multi Copy", True)
+    Private Reg As RegistryKey = My.Computer.Registry.LocalMachine.CreateSubKey("Software\DalmeNex Co.\Multi Copy")
     Private CopyEngine, IsEmpty As Boolean 'for copy engine and empty status.
     Private CopyStr, Cur, Ver As String 'strings for copy engine and updates.
     Public Str, RegOpacityValue, RegLinefeeds, SetAltText, SetType As String 'strings for copy engine.
@@ -255,10 +255,13 @@ Public Class Main
                     If LST.SelectedIndex = -1 Then LST.SelectedIndex = 0
                     ' The clipboard hook is taken off while the next entry is written, so this
                     ' write does not raise ClipboardChanged and get captured back into the list;
-                    ' it is put back right after.
+                    ' it is put back right after, even when the write fails.
                     ClipboardHook.RemoveHook(False)
-                    Clipboard.SetText(LST.SelectedItem.ToString)
-                    ClipboardHook.InstallHook(Me.Handle, False)
+                    Try
+                        Clipboard.SetText(LST.SelectedItem.ToString)
+                    Finally
+                        ClipboardHook.InstallHook(Me.Handle, False)
+                    End Try
                     ' Steps to the next entry for the following paste and wraps after the last;
                     ' with 3 entries, index 2 moves to 0.
                     If LST.SelectedIndex + 1 < LST.Items.Count Then
@@ -270,7 +273,7 @@ Public Class Main
                 ' Ctrl+Alt+Z drops the newest entry, the one added last.
                 If e.Control = True And e.Alt = True And e.KeyValue = Keys.Z Then
                     If LST.Items.Count > 0 Then
-                        LST.Items.Remove(LST.Items(LST.Items.Count - 1))
+                        LST.Items.RemoveAt(LST.Items.Count - 1)
                     End If
                 End If
                 If e.Control = True And e.Alt = True And e.KeyValue = Keys.D Then
@@ -325,8 +328,8 @@ Public Class Main
             My.Computer.Network.DownloadFile("http://update.example/multicopy/update.ver", AppData & "\multicopy.ver", "", "", False, 1000000000, True)
             Cur = My.Computer.FileSystem.ReadAllText(App & "\update\update.ver")
             Ver = My.Computer.FileSystem.ReadAllText(AppData & "\multicopy.ver")
-            ' The two version files are compared as text, not as numbers.
-            If Ver > Cur Then
+            ' The two version files are compared as versions, so 1.10 is newer than 1.9.
+            If New Version(Ver) > New Version(Cur) Then
                 If MsgBox("New updates available! Do you want to update now?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, Text) = MsgBoxResult.Yes Then Process.Start(System.IO.Path.Combine(Application.StartupPath, "Updater.exe"))
             End If
         Catch
@@ -370,7 +373,7 @@ Public Class Main
     End Sub
 
     Private Sub TClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TClear.Click, MClear.Click, SClear.Click
-        If MsgBox("Are you sure you want to delete all items?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
+        If MsgBox("Are you sure you want to delete all items?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
             LST.Items.Clear()
             IsEmpty = True
         End If
@@ -411,8 +414,8 @@ Public Class Main
     Private Sub SRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SRemove.Click, MRemove.Click
         Try
             If LST.SelectedItems.Count > 0 Then
-                If MsgBox("Are you sure you want to delete the selected item?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
-                    LST.Items.Remove(LST.SelectedItem)
+                If MsgBox("Are you sure you want to delete the selected item?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
+                    LST.Items.RemoveAt(LST.SelectedIndex)
                     LST.SelectedIndex = 0
                 End If
             End If
@@ -429,9 +432,8 @@ Public Class Main
 
     Private Sub MImport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MImport.Click
         If Open.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Split on Chr(13) only, so CRLF lines keep a leading LF: "a" CR LF "b" gives "a" and
-            ' LF "b".
-            LST.Items.AddRange(My.Computer.FileSystem.ReadAllText(Open.FileName).Split(Chr(13)))
+            ' A line ends in CR LF or in CR alone: "a" CR LF "b" gives "a" and "b".
+            LST.Items.AddRange(My.Computer.FileSystem.ReadAllText(Open.FileName).Split(New String() {vbCrLf, vbCr}, StringSplitOptions.None))
         End If
     End Sub
 
