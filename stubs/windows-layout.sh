@@ -5,4 +5,4 @@
 set -e
 mkdir -p /etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run
 mkdir -p "$HOME/Desktop" "$HOME/.local/share/applications" \
-  "$HOME/.local/share/Microsoft/Internet Explorer/Quick Launch"
+  "$HOME/.config/Microsoft/Internet Explorer/Quick Launch"

@@ -12,7 +12,7 @@ Public Class SetupTests
     Friend Shared ReadOnly Shortcuts As String() = {
         Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "Multi Copy.lnk"),
         Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "applications", "Multi Copy.lnk"),
-        Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Microsoft", "Internet Explorer", "Quick Launch", "Multi Copy.lnk")}
+        Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Internet Explorer", "Quick Launch", "Multi Copy.lnk")}
     Private Const UninstallKey As String = "Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy\"
 
     ''' <summary>
@@ -118,7 +118,7 @@ Public Class SetupTests
     End Sub
 
     <Fact>
-    Public Sub MissingDataShowsTheErrorsPageInFront()
+    Public Sub MissingDataShowsTheErrorsPageInFrontAndBrokenDataFails()
         Prepare(False)
         Ui.Run(Sub()
                    Dim Form As Global.Setup.Wizard = Wizard()
@@ -130,6 +130,9 @@ Public Class SetupTests
                    Assert.True(Form.Controls.GetChildIndex(Form.Page8) < Form.Controls.GetChildIndex(Form.Page7))
                    Assert.Equal("Data file doesn't exists.", Form.Page8.R.Text)
                End Sub)
+        Prepare(True)
+        File.WriteAllText(Path.Combine(Application.StartupPath, "data.rar"), "not an archive")
+        Assert.Equal("Data file couldn't be extracted.", Install(Dest, False))
     End Sub
 
     <Fact>
@@ -139,6 +142,7 @@ Public Class SetupTests
         Assert.Equal(Dest & "\", UninstallValue("DestPath"))
         Assert.True(File.Exists(Path.Combine(Dest, "Multi Copy.exe")))
         Assert.Equal("1", UninstallValue("QuickLaunchShortcut"))
+        Assert.True(File.Exists(Shortcuts(2)))
     End Sub
 
     <Fact>

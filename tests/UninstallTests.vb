@@ -43,9 +43,9 @@ Public Class UninstallTests
                    Form.Page2.BNext.PerformClick()
                    Assert.True(If(Reinstall, Form.Page3, Form.Page4).Visible)
                    Ui.Pump(1500)
-                   If Form.Page6.Visible And Form.Controls.GetChildIndex(Form.Page6) < Form.Controls.GetChildIndex(Form.Page5) Then
+                   If Form.Page6.Visible And Not Form.Page5.Visible Then
                        Shown = "Errors: " & Form.Page6.R.Text
-                   ElseIf Form.Page5.Visible Then
+                   ElseIf Form.Page5.Visible And Not Form.Page6.Visible Then
                        Shown = "Finish"
                    End If
                End Sub)
@@ -64,12 +64,12 @@ Public Class UninstallTests
     End Sub
 
     <Fact>
-    Public Sub UninstallWithoutAnInstallStillFinishesAndAMissingShortcutStopsTheRest()
+    Public Sub UninstallPassesOverAMissingShortcutAndWithoutAnInstallShowsTheErrorPage()
         Assert.Equal("", Install(True))
         File.Delete(SetupTests.Shortcuts(0))
         Assert.Equal("Finish", Choose(False))
-        Assert.Equal({False, True, True}, SetupTests.Shortcuts.Select(AddressOf File.Exists))
-        Assert.Equal("Finish", Choose(False))
+        Assert.Equal({False, False, False}, SetupTests.Shortcuts.Select(AddressOf File.Exists))
+        Assert.StartsWith("Errors: ", Choose(False))
     End Sub
 
     <Fact>
@@ -89,6 +89,14 @@ Public Class UninstallTests
         Assert.Equal("", Install(True))
         File.Delete(Path.Combine(SetupTests.Data, "Unrar.exe"))
         Assert.StartsWith("Errors: ", Choose(True))
+        Assert.Equal("", Install(True))
+        File.WriteAllText(Path.Combine(SetupTests.Data, "data.rar"), "not an archive")
+        Assert.Equal("Errors: Data file couldn't be extracted.", Choose(True))
+        ' Without the uninstall key nothing is written back with the paths it held.
+        Assert.Equal("", Install(True))
+        Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy")
+        Assert.StartsWith("Errors: ", Choose(True))
+        Assert.Null(SetupTests.UninstallValue("DataPath"))
     End Sub
 
     <Fact>

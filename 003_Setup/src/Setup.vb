@@ -35,20 +35,23 @@ Public Class Setup
             End If
             D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
             S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
-            ' On Windows XP LocalApplicationData sits under "Local Settings\Application Data".
-            ' Dropping "\Local Settings" gives the roaming Application Data folder that holds
-            ' Quick Launch. Paths without that segment stay unchanged.
-            Q = (Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk").Replace("\Local Settings", "")
+            ' Quick Launch is in the roaming Application Data folder.
+            Q = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk"
             Progress.Value = 25
             Status = "Copying files..."
             If Not IO.File.Exists(App & "data.rar") Then
                 Err = "Data file doesn't exists."
                 Tmr.Enabled = True
+                Exit Sub
             Else
                 ' x extracts with folder paths and -o+ overwrites existing files. Paths are quoted
                 ' for spaces, the folder without its last backslash, which would escape the quote.
-                ' WaitForExit is needed because the lines below read the extracted Uninstall.exe.
-                Process.Start(App & "Unrar.exe", " x -o+ """ & App & "data.rar"" """ & Adr.TrimEnd("\"c) & """").WaitForExit()
+                ' WaitForExit is needed because the lines below read the extracted Uninstall.exe;
+                ' an exit code other than 0 means the files were not all extracted.
+                With Process.Start(App & "Unrar.exe", " x -o+ """ & App & "data.rar"" """ & Adr.TrimEnd("\"c) & """")
+                    .WaitForExit()
+                    If .ExitCode <> 0 Then Throw New Exception("Data file couldn't be extracted.")
+                End With
                 ' Overwrite is on so a reinstall replaces the copies kept under Data.
                 IO.File.Copy(App & "data.rar", Data & "data.rar", True)
                 IO.File.Copy(App & "Unrar.exe", Data & "Unrar.exe", True)

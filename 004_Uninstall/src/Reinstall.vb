@@ -15,9 +15,8 @@ Public Class Reinstall
             Me.Label3.Text = "Preparing to reinstall..."
             D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
             S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
-            ' Where local data sits under "\Local Settings", dropping that segment gives the
-            ' per-user Application Data folder that holds Quick Launch.
-            Q = (Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk").Replace("\Local Settings", "")
+            ' Quick Launch is in the roaming Application Data folder.
+            Q = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk"
 
             'Display the 2nd progress
             Me.ProgressBar1.Value = 25
@@ -37,15 +36,19 @@ Public Class Reinstall
                 ' quoted because they can contain spaces, the folder without its last backslash,
                 ' which would escape the quote.
                 Dim str As String = " x -o+ " & Chr(34) & App & "data.rar" & Chr(34) & " " & Chr(34) & Adr.TrimEnd("\"c) & Chr(34)
-                'Unrar To Program Files
-                Process.Start(s, str).WaitForExit()
+                'Unrar To Program Files; an exit code other than 0 means the files were not all extracted
+                With Process.Start(s, str)
+                    .WaitForExit()
+                    If .ExitCode <> 0 Then Throw New Exception("Data file couldn't be extracted.")
+                End With
                 'Delete redundant files
                 System.IO.File.Delete(Adr & "Uninstall.exe")
             Catch ex As Exception
-                ' Setting this shows the error page on a later tick, but the registry and shortcut
-                ' steps below still run.
+                ' Setting this shows the error page on a later tick; the registry and shortcut
+                ' steps below are not run with the paths that could not be read or used.
                 Main.ErrStr = ex.Message
                 Timer2.Enabled = True
+                Exit Sub
             End Try
 
             'Display the 3rd progress

@@ -20,22 +20,28 @@ Public Class Uninstall
 
             D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
             S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
-            ' Drops "\Local Settings", so "...\Local Settings\Application Data\Microsoft\..."
-            ' becomes "...\Application Data\Microsoft\...". Paths without that segment pass
-            ' unchanged.
-            Q = (System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk").Replace("\Local Settings", "")
+            ' Quick Launch is in the roaming Application Data folder.
+            Q = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk"
 
             ProgressBar1.Value = 25
             Label3.Text = "Deleting files..."
 
-            ' Each step has its own Try, so a failure skips only the rest of that step. Data is
-            ' deleted only if the install folder delete succeeded.
+            ' Each step has its own Try. Without the uninstall key, or with the install folder
+            ' left, the error page shows and nothing else is removed. Data is deleted only if the
+            ' install folder delete succeeded; what stays of it (this program, which runs from
+            ' there and which Windows keeps while it runs) doesn't stop the steps after.
             Try
                 Key = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy", True)
                 Adr = Key.GetValue("DestPath", "")
                 Directory.Delete(Adr, True)
-                Directory.Delete(Data, True)
-            Catch
+                Try
+                    Directory.Delete(Data, True)
+                Catch
+                End Try
+            Catch ex As Exception
+                Main.ErrStr = ex.Message
+                Timer2.Enabled = True
+                Exit Sub
             End Try
 
             ProgressBar1.Value = 50
@@ -45,19 +51,19 @@ Public Class Uninstall
                 Key = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run\", True)
                 ' False keeps an absent value from raising.
                 Key.DeleteValue("DalmeNex Multi Copy", False)
-                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy")
-                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\DalmeNex Co.\Multi Copy")
+                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\DalmeNex Multi Copy", False)
+                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\DalmeNex Co.\Multi Copy", False)
             Catch
             End Try
 
             ProgressBar1.Value = 75
             Label3.Text = "Finishing uninstallation..."
 
-            ' The first shortcut that cannot be deleted stops the ones after it.
+            ' A shortcut that is already gone is passed over.
             Try
-                Kill(D)
-                Kill(S)
-                Kill(Q)
+                File.Delete(D)
+                File.Delete(S)
+                File.Delete(Q)
             Catch
             End Try
 
