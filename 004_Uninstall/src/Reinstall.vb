@@ -8,7 +8,7 @@ Public Class Reinstall
     Dim Data As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\DalmeNex Corporation\Multi Copy\"
     Private WshShell As IWshRuntimeLibrary.WshShellClass
 
-    Private Sub Install_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Reinstall_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             'Display the 1rs progress
             Me.ProgressBar1.Value = 0

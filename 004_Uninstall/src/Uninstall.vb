@@ -11,7 +11,7 @@ Public Class Uninstall
     Dim Q As String
     Dim Adr As String
 
-    Private Sub Install_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Uninstall_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 
