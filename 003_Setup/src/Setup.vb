@@ -33,8 +33,8 @@ Public Class Setup
             If Not IO.File.Exists(Data) Then
                 IO.Directory.CreateDirectory(Data)
             End If
-            D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
-            S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
+            D = My.Computer.FileSystem.SpecialDirectories.Desktop & "\Multi Copy.lnk"
+            S = My.Computer.FileSystem.SpecialDirectories.Programs & "\Multi Copy.lnk"
             ' Quick Launch is in the roaming Application Data folder.
             Q = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk"
             Progress.Value = 25
@@ -95,7 +95,6 @@ Public Class Setup
                 Key.SetValue("DesktopShortcut", "1")
                 WshShell = New WshShellClass
                 Dim objShortcut As IWshShortcut = DirectCast(WshShell.CreateShortcut(D), IWshRuntimeLibrary.IWshShortcut)
-                WshShell.CreateShortcut(D)
                 objShortcut.TargetPath = Adr & "Multi Copy.exe"
                 objShortcut.IconLocation = Adr & "Icon.ico"
                 objShortcut.Description = "Launch DalmeNex Multi Copy"
@@ -109,7 +108,6 @@ Public Class Setup
                 Key.SetValue("StartMenuShortcut", "1")
                 WshShell = New WshShellClass
                 Dim objShortcut As IWshShortcut = DirectCast(WshShell.CreateShortcut(S), IWshRuntimeLibrary.IWshShortcut)
-                WshShell.CreateShortcut(S)
                 objShortcut.TargetPath = Adr & "Multi Copy.exe"
                 objShortcut.IconLocation = Adr & "Icon.ico"
                 objShortcut.Description = "Launch DalmeNex Multi Copy"
@@ -123,7 +121,6 @@ Public Class Setup
                 Key.SetValue("QuickLaunchShortcut", "1")
                 WshShell = New WshShellClass
                 Dim objShortcut As IWshShortcut = DirectCast(WshShell.CreateShortcut(Q), IWshRuntimeLibrary.IWshShortcut)
-                WshShell.CreateShortcut(Q)
                 objShortcut.TargetPath = Adr & "Multi Copy.exe"
                 objShortcut.IconLocation = Adr & "Icon.ico"
                 objShortcut.Description = "Launch DalmeNex Multi Copy"

@@ -13,8 +13,8 @@ Public Class Reinstall
             'Display the 1rs progress
             Me.ProgressBar1.Value = 0
             Me.Label3.Text = "Preparing to reinstall..."
-            D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
-            S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
+            D = My.Computer.FileSystem.SpecialDirectories.Desktop & "\Multi Copy.lnk"
+            S = My.Computer.FileSystem.SpecialDirectories.Programs & "\Multi Copy.lnk"
             ' Quick Launch is in the roaming Application Data folder.
             Q = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk"
 
@@ -31,13 +31,11 @@ Public Class Reinstall
                 ' survives the extraction.
                 System.IO.Directory.Delete(Adr, True)
                 System.IO.Directory.CreateDirectory(Adr)
-                Dim s As String = App & "Unrar.exe"
                 ' x extracts with folder paths and -o+ overwrites existing files; both paths are
                 ' quoted because they can contain spaces, the folder without its last backslash,
                 ' which would escape the quote.
-                Dim str As String = " x -o+ " & Chr(34) & App & "data.rar" & Chr(34) & " " & Chr(34) & Adr.TrimEnd("\"c) & Chr(34)
                 'Unrar To Program Files; an exit code other than 0 means the files were not all extracted
-                With Process.Start(s, str)
+                With Process.Start(App & "Unrar.exe", " x -o+ " & Chr(34) & App & "data.rar" & Chr(34) & " " & Chr(34) & Adr.TrimEnd("\"c) & Chr(34))
                     .WaitForExit()
                     If .ExitCode <> 0 Then Throw New Exception("Data file couldn't be extracted.")
                 End With
@@ -87,7 +85,6 @@ Public Class Reinstall
                     WshShell = New IWshRuntimeLibrary.WshShellClass
                     Dim MyShortcut1 As IWshRuntimeLibrary.IWshShortcut
                     MyShortcut1 = WshShell.CreateShortcut(D)
-                    WshShell.CreateShortcut(D)
                     MyShortcut1.TargetPath = Adr & "Multi Copy.exe"
                     MyShortcut1.IconLocation = Adr & "Icon.ico"
                     MyShortcut1.Description = "Launch DalmeNex Multi Copy"
@@ -98,7 +95,6 @@ Public Class Reinstall
                     WshShell = New IWshRuntimeLibrary.WshShellClass
                     Dim MyShortcut2 As IWshRuntimeLibrary.IWshShortcut
                     MyShortcut2 = WshShell.CreateShortcut(S)
-                    WshShell.CreateShortcut(S)
                     MyShortcut2.TargetPath = Adr & "Multi Copy.exe"
                     MyShortcut2.IconLocation = Adr & "Icon.ico"
                     MyShortcut2.Description = "Launch DalmeNex Multi Copy"
@@ -109,7 +105,6 @@ Public Class Reinstall
                     WshShell = New IWshRuntimeLibrary.WshShellClass
                     Dim MyShortcut3 As IWshRuntimeLibrary.IWshShortcut
                     MyShortcut3 = WshShell.CreateShortcut(Q)
-                    WshShell.CreateShortcut(Q)
                     MyShortcut3.TargetPath = Adr & "Multi Copy.exe"
                     MyShortcut3.IconLocation = Adr & "Icon.ico"
                     MyShortcut3.Description = "Launch DalmeNex Multi Copy"

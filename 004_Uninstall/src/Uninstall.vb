@@ -18,8 +18,8 @@ Public Class Uninstall
             ProgressBar1.Value = 25
             Label3.Text = "Preparing to uninstall..."
 
-            D = My.Computer.FileSystem.SpecialDirectories.Desktop.ToString & "\Multi Copy.lnk"
-            S = My.Computer.FileSystem.SpecialDirectories.Programs.ToString & "\Multi Copy.lnk"
+            D = My.Computer.FileSystem.SpecialDirectories.Desktop & "\Multi Copy.lnk"
+            S = My.Computer.FileSystem.SpecialDirectories.Programs & "\Multi Copy.lnk"
             ' Quick Launch is in the roaming Application Data folder.
             Q = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Microsoft\Internet Explorer\Quick Launch\Multi Copy.lnk"
 
