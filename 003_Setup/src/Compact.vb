@@ -35,9 +35,7 @@ Public Class Compact
             BInstall.Text = "Finish"
             BInstall.Select()
         Else
-            Dim MB As MsgBoxResult
-            MB = MsgBox("Do you want to run the installed software now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Installation Completed")
-            If MB = MsgBoxResult.Yes Then
+            If MsgBox("Do you want to run the installed software now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Installation Completed") = MsgBoxResult.Yes Then
                 ' G2 is never re-enabled, so TextBox1 still holds the folder that was installed
                 ' to.
                 System.Diagnostics.Process.Start(System.IO.Path.Combine(TextBox1.Text, "Multi Copy.exe"))

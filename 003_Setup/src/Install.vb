@@ -10,9 +10,7 @@ Public Class Install
                       Timer2)
     End Sub
     Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
-        Dim Ans As MsgBoxResult
-        Ans = MsgBox("Are you sure you want to cancel the setup?" & Chr(13) & Chr(13) & "If you exit now, the program will not be installed.", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "DalmeNex Install Now")
-        If Ans = MsgBoxResult.Yes Then
+        If MsgBox("Are you sure you want to cancel the setup?" & Chr(13) & Chr(13) & "If you exit now, the program will not be installed.", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "DalmeNex Install Now") = MsgBoxResult.Yes Then
             End
         End If
     End Sub

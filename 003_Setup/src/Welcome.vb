@@ -1,8 +1,5 @@
 Public Class Welcome
 
-    'Wizard Mode
-    Dim W As String
-
     Private Sub BNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNext.Click
 
         Wizard.Page1.Visible = False
@@ -22,11 +19,9 @@ Public Class Welcome
     Private Sub Welcome_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' A missing key reads as "No"; only exactly "Yes" checks the box.
-        W = GetSetting("DalmeNex Install Now", "Mode", "Wizard", "No")
-
         ' Setting Checked raises CheckedChanged only on a change, so "Yes" is written back and
         ' "No" writes nothing.
-        If W = "Yes" Then
+        If GetSetting("DalmeNex Install Now", "Mode", "Wizard", "No") = "Yes" Then
             CheckBox1.Checked = True
         Else
             CheckBox1.Checked = False
