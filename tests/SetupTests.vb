@@ -122,7 +122,7 @@ Public Class SetupTests
         Prepare(False)
         Ui.Run(Sub()
                    Dim Form As Global.Setup.Wizard = Wizard()
-                   Form.File = Dest
+                   Form.Dest = Dest
                    Form.Page1.Visible = False
                    Form.Page6.Visible = True
                    Ui.Pump(1000)

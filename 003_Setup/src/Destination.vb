@@ -8,7 +8,7 @@ Public Class Destination
     End Sub
     Private Sub BNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNext.Click
         ' The path is stored before the page switch, so it is set once Page4 is visible.
-        Wizard.File = TextBox1.Text
+        Wizard.Dest = TextBox1.Text
         Wizard.Page3.Visible = False
         Wizard.Page4.Visible = True
     End Sub

@@ -8,10 +8,10 @@ Public Class Finish
             If CheckBox1.Checked Then
                 ' Avoids a doubled backslash when the install folder already ends with one. A
                 ' slash, which Windows takes too, lets Mono find the program's folder.
-                If Wizard.File.EndsWith("\") Then
-                    Process.Start(Wizard.File & "Multi Copy.exe")
+                If Wizard.Dest.EndsWith("\") Then
+                    Process.Start(Wizard.Dest & "Multi Copy.exe")
                 Else
-                    Process.Start(Wizard.File & "/Multi Copy.exe")
+                    Process.Start(Wizard.Dest & "/Multi Copy.exe")
                 End If
             End If
         Catch

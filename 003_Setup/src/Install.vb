@@ -6,7 +6,7 @@ Public Class Install
         Dim Setup As New Setup
         ' Setup.Install is handed ProgressBar1 and Timer2; Timer1 moves on to Page7 when the bar
         ' reaches 100, while a Timer2 tick moves on to Page8 instead.
-        Setup.Install(Wizard.File, Label3.Text, Wizard.ErrStr, Wizard.Desktop, Wizard.Start, Wizard.Quick, ProgressBar1, _
+        Setup.Install(Wizard.Dest, Label3.Text, Wizard.ErrStr, Wizard.Desktop, Wizard.StartMenu, Wizard.QuickLaunch, ProgressBar1, _
                       Timer2)
     End Sub
     Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click

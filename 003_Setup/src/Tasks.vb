@@ -5,8 +5,8 @@ Public Class Tasks
         ' Choices are copied to Wizard before leaving the page. The boxes start checked, so
         ' untouched boxes mean yes.
         Wizard.Desktop = CheckBox1.Checked
-        Wizard.Start = CheckBox2.Checked
-        Wizard.Quick = CheckBox3.Checked
+        Wizard.StartMenu = CheckBox2.Checked
+        Wizard.QuickLaunch = CheckBox3.Checked
 
         Wizard.Page4.Visible = False
         Wizard.Page5.Visible = True

@@ -2,6 +2,6 @@
 ''' The wizard's form: its pages, one shown at a time, and the choices they hand on to Install.
 ''' </summary>
 Public Class Wizard
-    Public File, ErrStr As String
-    Public Desktop, Start, Quick As Boolean
+    Public Dest, ErrStr As String
+    Public Desktop, StartMenu, QuickLaunch As Boolean
 End Class
