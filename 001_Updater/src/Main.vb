@@ -5,8 +5,8 @@ Public Class Main
     Dim AppData As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\DalmeNex Corporation\Multi Copy"
     Dim Cur As String
     Dim Ver As String
-    Dim App As Object = Application.StartupPath
-    Dim Tmp As Object = AppData & "\upd"
+    Dim App As String = Application.StartupPath
+    Dim Tmp As String = AppData & "\upd"
     Dim Lst As String()
     Dim i As Integer
 
