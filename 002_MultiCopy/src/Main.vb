@@ -92,7 +92,7 @@ Public Class Main
         End Try
     End Sub
 
-    Private Sub MoveListViewItem(ByVal Where As String)
+    Private Sub MoveListItem(ByVal Where As String)
         Try
             With LST
                 Dim str As String 'to store the working item
@@ -400,11 +400,11 @@ Public Class Main
     End Sub
 
     Private Sub SMoveUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SMoveUp.Click, MMoveUp.Click
-        MoveListViewItem("Up")
+        MoveListItem("Up")
     End Sub
 
     Private Sub SMoveDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SMoveDown.Click, MMoveDown.Click
-        MoveListViewItem("Down")
+        MoveListItem("Down")
     End Sub
 
     ''' <summary>
@@ -444,8 +444,8 @@ Public Class Main
     Private Sub MExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MExport.Click
         Dim txt As String = ""
         If Save.ShowDialog = Windows.Forms.DialogResult.OK Then
-            For Each ebook As String In LST.Items
-                txt += ebook + vbCrLf
+            For Each Item As String In LST.Items
+                txt += Item + vbCrLf
             Next
             My.Computer.FileSystem.WriteAllText(Save.FileName, txt.Trim, False)
         End If
