@@ -10,7 +10,7 @@ Public Class Reinstall
 
     Private Sub Reinstall_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            'Display the 1rs progress
+            'Display the 1st progress
             Me.ProgressBar1.Value = 0
             Me.Label3.Text = "Preparing to reinstall..."
             D = My.Computer.FileSystem.SpecialDirectories.Desktop & "\Multi Copy.lnk"
